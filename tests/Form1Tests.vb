@@ -1,0 +1,62 @@
+' Shows Form1 as the program does, against dbo.Angestellten in MeineDatenbank, which each test fills anew.
+Public Class Form1Tests
+    Implements IDisposable
+
+    Private ReadOnly Connection As New NpgsqlConnection("Host=localhost;Database=MeineDatenbank;Username=meinedatenbank;Password=meinedatenbank")
+    Private ReadOnly Form As Form1
+
+    Public Sub New()
+        Connection.Open()
+        Query("TRUNCATE dbo.Angestellten RESTART IDENTITY")
+        For Each person As String() In {({"Anna", "Meier", "111"}), ({"Ben", "Kurz", "222"}), ({"Anna", "Vogt", "333"})}
+            Query("INSERT INTO dbo.Angestellten (Vorname, Nachname, Telefonnummer) VALUES (@Vorname, @Nachname, @Telefonnummer)", person)
+        Next
+        Form = New Form1()
+        Form.Show()
+        Application.DoEvents()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Form.Dispose()
+        Connection.Dispose()
+    End Sub
+
+    Private Function Query(ByVal sql As String, ParamArray values As String()) As Object
+        Using command As New NpgsqlCommand(sql, Connection)
+            For i As Integer = 0 To values.Length - 1
+                command.Parameters.AddWithValue({"@Vorname", "@Nachname", "@Telefonnummer"}(i), values(i))
+            Next
+            Return command.ExecuteScalar()
+        End Using
+    End Function
+
+    Private Function Text(ByVal name As String) As String
+        Return Form.Controls(name).Text
+    End Function
+
+    Private Sub Click(ByVal name As String)
+        CType(Form.Controls(name), Button).PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    Private Function GridNames() As String
+        Dim grid As DataGridView = CType(Form.Controls("DataGridView1"), DataGridView)
+        Return String.Join(",", From row As DataGridViewRow In grid.Rows Where Not row.IsNewRow Select row.Cells(1).Value & " " & row.Cells(2).Value)
+    End Function
+
+    <Fact>
+    Public Sub LoadShowsEveryEmployeeAndTheFirstInTheTextBoxes()
+        Assert.Equal("Anna Meier,Ben Kurz,Anna Vogt", GridNames())
+        Assert.Equal({"Anna", "Meier", "111"}, {Text("txt_Name"), Text("txt_SurName"), Text("txt_Tel")})
+    End Sub
+
+    <Fact>
+    Public Sub BrowseMovesForwardAndBack()
+        Click("btn_Vor")
+        Assert.Equal("Kurz", Text("txt_SurName"))
+        Click("btn_Vor")
+        Assert.Equal("Vogt", Text("txt_SurName"))
+        Click("bnt_Back")
+        Assert.Equal({"Ben", "Kurz", "222"}, {Text("txt_Name"), Text("txt_SurName"), Text("txt_Tel")})
+    End Sub
+End Class
