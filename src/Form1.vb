@@ -5,6 +5,7 @@ Public Class Form1
     End Sub
 
     Private Sub btn_Save_Click(sender As Object, e As EventArgs) Handles btn_Save.Click
+        Me.AngestelltenBindingSource.EndEdit()
         Me.AngestelltenTableAdapter.Update(Me.MeineDatenbankDataSet)
     End Sub
 

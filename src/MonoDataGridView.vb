@@ -1,5 +1,6 @@
 ' Works around Mono's DataGridView, which calls CurrencyManager.AddNew as soon as its new row gets the
-' current cell: a bound grid that is filled from an empty table shows no rows. Elsewhere the base runs.
+' current cell: a bound grid that is filled from an empty table shows no rows, and a row typed into the
+' new row kills the program. Elsewhere the base runs.
 Public Class MonoDataGridView
     Inherits DataGridView
 
@@ -11,5 +12,18 @@ Public Class MonoDataGridView
         ElseIf Me.CurrentCell IsNot Nothing AndAlso Me.CurrentCell.RowIndex <> Me.NewRowIndex Then
             Me.CurrentCell = Me.Rows(Me.NewRowIndex).Cells(Me.CurrentCell.ColumnIndex)
         End If
+    End Sub
+
+    Protected Overrides Sub OnCellBeginEdit(ByVal e As DataGridViewCellCancelEventArgs)
+        If Not OnMono OrElse e.RowIndex <> Me.NewRowIndex Then
+            MyBase.OnCellBeginEdit(e)
+            Return
+        End If
+        ' Adds a plain row to the bound table, which shows above the new row, and edits that one instead.
+        Dim table As DataTable = CType(CType(Me.DataSource, BindingSource).List, DataView).Table
+        table.Rows.Add(table.NewRow())
+        e.Cancel = True
+        Me.CurrentCell = Me.Rows(Me.NewRowIndex - 1).Cells(e.ColumnIndex)
+        Me.BeginEdit(True)
     End Sub
 End Class

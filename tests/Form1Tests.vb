@@ -35,13 +35,17 @@ Public Class Form1Tests
     End Function
 
     Private Sub Click(ByVal name As String)
+        Form.Controls(name).Focus()
         CType(Form.Controls(name), Button).PerformClick()
         Application.DoEvents()
     End Sub
 
+    Private Function Grid() As DataGridView
+        Return CType(Form.Controls("DataGridView1"), DataGridView)
+    End Function
+
     Private Function GridNames() As String
-        Dim grid As DataGridView = CType(Form.Controls("DataGridView1"), DataGridView)
-        Return String.Join(",", From row As DataGridViewRow In grid.Rows Where Not row.IsNewRow Select row.Cells(1).Value & " " & row.Cells(2).Value)
+        Return String.Join(",", From row As DataGridViewRow In Grid().Rows Where Not row.IsNewRow Select row.Cells(1).Value & " " & row.Cells(2).Value)
     End Function
 
     <Fact>
@@ -58,5 +62,36 @@ Public Class Form1Tests
         Assert.Equal("Vogt", Text("txt_SurName"))
         Click("bnt_Back")
         Assert.Equal({"Ben", "Kurz", "222"}, {Text("txt_Name"), Text("txt_SurName"), Text("txt_Tel")})
+    End Sub
+
+    <Fact>
+    Public Sub SaveWritesATextBoxEdit()
+        Form.Controls("txt_SurName").Focus()
+        Form.Controls("txt_SurName").Text = "Meyer"
+        Click("btn_Save")
+        Assert.Equal("Meyer", Query("SELECT Nachname FROM dbo.Angestellten WHERE Id = 1"))
+    End Sub
+
+    <Fact>
+    Public Sub SaveInsertsTwoEmployeesTypedIntoTheNewRow()
+        For Each name As String In {"Clara", "Dora"}
+            Grid().Focus()
+            Grid().CurrentCell = Grid().Rows(Grid().NewRowIndex).Cells(1)
+            Grid().BeginEdit(True)
+            Grid().EditingControl.Text = name
+            Click("btn_Save")
+        Next
+        Assert.Equal("Anna Meier,Ben Kurz,Anna Vogt,Clara ,Dora ", GridNames())
+        Assert.Equal(5, Grid().Rows(4).Cells(0).Value)
+        Assert.Equal("5", Query("SELECT Id FROM dbo.Angestellten WHERE Vorname = @Vorname", "Dora").ToString())
+    End Sub
+
+    <Fact>
+    Public Sub SaveDeletesARowDeletedInTheGrid()
+        ' What the grid's Delete key does with the selected row.
+        Form.BindingContext(Grid().DataSource, Grid().DataMember).RemoveAt(1)
+        Click("btn_Save")
+        Assert.Equal("Anna Meier,Anna Vogt", GridNames())
+        Assert.Equal("1,3", Query("SELECT string_agg(Id::text, ',' ORDER BY Id) FROM dbo.Angestellten"))
     End Sub
 End Class
