@@ -155,7 +155,6 @@ Partial Class Form1
         '
         'txt_Filter
         '
-        Me.txt_Filter.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.AngestelltenBindingSource, "Telefonnummer", True))
         Me.txt_Filter.Location = New System.Drawing.Point(184, 249)
         Me.txt_Filter.Name = "txt_Filter"
         Me.txt_Filter.Size = New System.Drawing.Size(100, 20)

@@ -20,12 +20,13 @@ Public Class Form1
 
     Private Sub btn_Filter_Click(sender As Object, e As EventArgs) Handles btn_Filter.Click
         Dim selVornameStr As String = "SELECT * FROM dbo.Angestellten WHERE VORNAME = @Vorname;"
-        ' Any later Fill through this adapter loads only rows whose Vorname equals the filter
-        ' text.
+        ' From here on, Fill through this adapter loads only rows whose Vorname equals the filter
+        ' text; the table is filled again at the end.
         Me.AngestelltenTableAdapter.Adapter.SelectCommand.CommandText = selVornameStr
         ' Clearing first keeps repeated clicks from adding a second @Vorname parameter.
         Me.AngestelltenTableAdapter.Adapter.SelectCommand.Parameters.Clear()
         Me.AngestelltenTableAdapter.Adapter.SelectCommand.Parameters.AddWithValue("@Vorname", Me.txt_Filter.Text)
+        Me.AngestelltenTableAdapter.Fill(Me.MeineDatenbankDataSet.Angestellten)
 
     End Sub
 End Class

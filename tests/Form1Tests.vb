@@ -94,4 +94,13 @@ Public Class Form1Tests
         Assert.Equal("Anna Meier,Anna Vogt", GridNames())
         Assert.Equal("1,3", Query("SELECT string_agg(Id::text, ',' ORDER BY Id) FROM dbo.Angestellten"))
     End Sub
+
+    <Fact>
+    Public Sub FilterShowsOnlyTheEmployeesWithTheTypedFirstName()
+        Form.Controls("txt_Filter").Focus()
+        Form.Controls("txt_Filter").Text = "Anna"
+        Click("btn_Filter")
+        Assert.Equal("Anna Meier,Anna Vogt", GridNames())
+        Assert.Equal({"Meier", "Anna"}, {Text("txt_SurName"), Text("txt_Filter")})
+    End Sub
 End Class
