@@ -34,6 +34,11 @@ Public Class Form1Tests
         Return Form.Controls(name).Text
     End Function
 
+    Private Sub TypeInto(ByVal name As String, ByVal value As String)
+        Form.Controls(name).Focus()
+        Form.Controls(name).Text = value
+    End Sub
+
     Private Sub Click(ByVal name As String)
         Form.Controls(name).Focus()
         CType(Form.Controls(name), Button).PerformClick()
@@ -66,8 +71,7 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub SaveWritesATextBoxEdit()
-        Form.Controls("txt_SurName").Focus()
-        Form.Controls("txt_SurName").Text = "Meyer"
+        TypeInto("txt_SurName", "Meyer")
         Click("btn_Save")
         Assert.Equal("Meyer", Query("SELECT Nachname FROM dbo.Angestellten WHERE Id = 1"))
     End Sub
@@ -97,8 +101,7 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub FilterShowsOnlyTheEmployeesWithTheTypedFirstName()
-        Form.Controls("txt_Filter").Focus()
-        Form.Controls("txt_Filter").Text = "Anna"
+        TypeInto("txt_Filter", "Anna")
         Click("btn_Filter")
         Assert.Equal("Anna Meier,Anna Vogt", GridNames())
         Assert.Equal({"Meier", "Anna"}, {Text("txt_SurName"), Text("txt_Filter")})
